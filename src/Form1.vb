@@ -199,7 +199,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click, toolSave.Click
         save.Show()
     End Sub
     Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -222,6 +222,18 @@ Public Class Form1
             System.Diagnostics.Process.Start(CurDir() & "\3D Merge.exe")
             Me.Close()
         End If
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub SidebysideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SidebysideToolStripMenuItem.Click
+        cMode.SelectedIndex = Mode.SideBySide
+    End Sub
+
+    Private Sub TopbottomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TopbottomToolStripMenuItem.Click
+        cMode.SelectedIndex = Mode.TopBottom
     End Sub
 
     Private Sub FullPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolFull.Click
