@@ -41,8 +41,8 @@ Public Class Form1
 
         ' Create output bitmap
         b = New Bitmap(left.Width, left.Height)
-        ' All drawing goes to i, an image built from a GDI handle of b; b only sets the size.
-        i = Image.FromHbitmap(b.GetHbitmap)
+        ' All drawing goes to i, which is b itself.
+        i = b
         g2 = Graphics.FromImage(i)
 
         ' VB "/" divides as floating point, and the Int32 conversion rounds half to even. A width
@@ -96,21 +96,31 @@ Public Class Form1
         ' Verify that both files exists before attempting to generate image
         If My.Computer.FileSystem.FileExists(txtRight.Text) And My.Computer.FileSystem.FileExists(txtLeft.Text) Then
 
-            ' Once loaded, il stays in use even if txtLeft changes later; only a new window reads
-            ' the file again.
-            If IsNothing(il) Then
-                il = Image.FromFile(txtLeft.Text)
-            End If
+            ' Once loaded, il and ir stay in use until txtLeft or txtRight changes.
+            Try
+                If IsNothing(il) Then
+                    il = Image.FromFile(txtLeft.Text)
+                End If
 
-            If IsNothing(ir) Then
-                ir = Image.FromFile(txtRight.Text)
-            End If
+                If IsNothing(ir) Then
+                    ir = Image.FromFile(txtRight.Text)
+                End If
+            Catch
+                MsgBox("Could not read image file", vbExclamation)
+                Exit Sub
+            End Try
 
             draw3D(il, ir, getMode)
 
         End If
     End Sub
 
+
+    Private Sub txtPath_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtLeft.TextChanged, txtRight.TextChanged
+        ' A new path means a new picture: both files are read again at the next merge.
+        il = Nothing
+        ir = Nothing
+    End Sub
 
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         ' Open file dialog
@@ -126,13 +136,18 @@ Public Class Form1
         ' Verify that both files exists before attempting to generate image
         If My.Computer.FileSystem.FileExists(txtRight.Text) And My.Computer.FileSystem.FileExists(txtLeft.Text) Then
 
-            If IsNothing(il) Then
-                il = Image.FromFile(txtLeft.Text)
-            End If
+            Try
+                If IsNothing(il) Then
+                    il = Image.FromFile(txtLeft.Text)
+                End If
 
-            If IsNothing(ir) Then
-                ir = Image.FromFile(txtRight.Text)
-            End If
+                If IsNothing(ir) Then
+                    ir = Image.FromFile(txtRight.Text)
+                End If
+            Catch
+                MsgBox("Could not read image file", vbExclamation)
+                Exit Sub
+            End Try
 
             draw3D(il, ir, getMode)
 
@@ -151,13 +166,18 @@ Public Class Form1
         ' Verify that both files exists before attempting to generate image
         If My.Computer.FileSystem.FileExists(txtRight.Text) And My.Computer.FileSystem.FileExists(txtLeft.Text) Then
 
-            If IsNothing(il) Then
-                il = Image.FromFile(txtLeft.Text)
-            End If
+            Try
+                If IsNothing(il) Then
+                    il = Image.FromFile(txtLeft.Text)
+                End If
 
-            If IsNothing(ir) Then
-                ir = Image.FromFile(txtRight.Text)
-            End If
+                If IsNothing(ir) Then
+                    ir = Image.FromFile(txtRight.Text)
+                End If
+            Catch
+                MsgBox("Could not read image file", vbExclamation)
+                Exit Sub
+            End Try
 
             draw3D(il, ir, getMode)
 

@@ -10,10 +10,11 @@ Public Class MainWindowTests
         Directory.CreateDirectory(Folder)
     End Sub
 
-    Private Shared Function Picture(ByVal name As String, ByVal colour As Color) As String
+    Private Shared Function Picture(ByVal name As String, ByVal colour As Color, _
+            Optional ByVal width As Integer = 40, Optional ByVal height As Integer = 20) As String
         Dim file As String = Path.Combine(Folder, name & ".png")
         If Not IO.File.Exists(file) Then
-            Using bmp As New Bitmap(40, 20), g As Graphics = Graphics.FromImage(bmp)
+            Using bmp As New Bitmap(width, height), g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(colour)
                 bmp.Save(file, Imaging.ImageFormat.Png)
             End Using
@@ -37,6 +38,21 @@ Public Class MainWindowTests
         Return main
     End Function
 
+    ' Runs act and closes the message box that it shows; tells whether one was shown.
+    Private Shared Function Answered(ByVal act As Action) As Boolean
+        Dim shown As Boolean = False
+        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Windows.Forms.Form In Windows.Forms.Application.OpenForms
+                                       If box.Modal Then shown = True : box.Close() : Exit For
+                                   Next
+                               End Sub
+        timer.Start()
+        act()
+        timer.Dispose()
+        Return shown
+    End Function
+
     Private Shared Sub AssertHalves(ByVal main As _3D_Merge.Form1, ByVal topBottom As Boolean)
         Dim img As Bitmap = CType(main.i, Bitmap)
         Assert.Equal(New Size(40, 20), img.Size)
@@ -55,6 +71,34 @@ Public Class MainWindowTests
         AssertHalves(main, True)
         main.cMode.SelectedIndex = 0
         AssertHalves(main, False)
+        ' A newly chosen left picture replaces the one merged before.
+        main.txtLeft.Text = Picture("green", Color.Green)
+        main.cMode.SelectedIndex = 1
+        Assert.Equal(Color.Green.ToArgb(), CType(main.i, Bitmap).GetPixel(20, 5).ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatIsNoPictureIsReportedAndNothingIsMerged()
+        Dim main As _3D_Merge.Form1 = LoadedWindow()
+        main.txtRight.Text = Path.Combine(Folder, "notes.txt")
+        IO.File.WriteAllText(main.txtRight.Text, "not a picture")
+        Assert.True(Answered(Sub() main.cMode.SelectedIndex = 1))
+        Assert.Null(main.i)
+    End Sub
+
+    <Fact>
+    Public Sub RedrawsKeepNoCopiesOfTheMergedImage()
+        Dim main As _3D_Merge.Form1 = LoadedWindow()
+        main.txtLeft.Text = Picture("bigleft", Color.Red, 1000, 1000)
+        main.txtRight.Text = Picture("bigright", Color.Blue, 1000, 1000)
+        main.cMode.SelectedIndex = 1
+        Dim before As Long = Diagnostics.Process.GetCurrentProcess().WorkingSet64
+        For n As Integer = 1 To 10
+            main.cMode.SelectedIndex = 0
+            main.cMode.SelectedIndex = 1
+        Next
+        ' Each merge is 4 MB; keeping all twenty would add 80 MB.
+        Assert.InRange(Diagnostics.Process.GetCurrentProcess().WorkingSet64 - before, Long.MinValue, 40000000L)
     End Sub
 
     <Fact>
