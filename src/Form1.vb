@@ -79,12 +79,11 @@ Public Class Form1
     End Sub
     Public Function getMode() As Int32
 
-        ' Any text other than "Top-bottom", including typed text, gives side-by-side; the returned
-        ' numbers match Mode.
+        ' Any text other than "Top-bottom", including typed text, gives side-by-side.
         If cMode.Text = "Top-bottom" Then
-            Return 1 ' top/bottom
+            Return Mode.TopBottom
         Else
-            Return 0 ' left/right
+            Return Mode.SideBySide
         End If
 
     End Function
