@@ -124,11 +124,8 @@ Public Class Form1
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         ' Open file dialog
         Dim NewOpen As New OpenFileDialog
-        Dim result As String = NewOpen.ShowDialog
 
-        ' ShowDialog's DialogResult is held as a string, and OK becomes "1", so this holds only
-        ' for OK.
-        If result = 1 Then ' they pressed "open"
+        If NewOpen.ShowDialog = DialogResult.OK Then ' they pressed "open"
             txtLeft.Text = NewOpen.FileName ' paste filename to textbox
         End If
 
@@ -156,9 +153,8 @@ Public Class Form1
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
         ' Open file dialog
         Dim NewOpen As New OpenFileDialog
-        Dim result As String = NewOpen.ShowDialog
 
-        If result = 1 Then ' they pressed "open"
+        If NewOpen.ShowDialog = DialogResult.OK Then ' they pressed "open"
             txtRight.Text = NewOpen.FileName ' paste filename to textbox
         End If
 
@@ -229,9 +225,8 @@ Public Class Form1
         ' The warning appears only when both paths are filled; otherwise the restart happens at
         ' once.
         If txtLeft.Text <> "" And txtRight.Text <> "" Then
-            Dim wrn As String = MsgBox("Any unsaved images will be lost. Are you sure you want to continue?", MsgBoxStyle.YesNoCancel, "New Image")
-            ' 6 is the Yes result; No and Cancel both leave this window open.
-            If wrn = 6 Then ' user clicked Yes
+            ' No and Cancel both leave this window open.
+            If MsgBox("Any unsaved images will be lost. Are you sure you want to continue?", MsgBoxStyle.YesNoCancel, "New Image") = MsgBoxResult.Yes Then ' user clicked Yes
                 ' Starting over launches a new process from the current directory and closes this
                 ' one, so all state begins fresh.
                 System.Diagnostics.Process.Start(CurDir() & "\3D Merge.exe")
