@@ -34,7 +34,7 @@ Public Class MainWindowTests
 
     Private Function MergedWindow() As _3D_Merge.Form1
         Dim main As _3D_Merge.Form1 = LoadedWindow()
-        main.cMode.SelectedIndex = 1
+        main.cMode.SelectedIndex = _3D_Merge.Form1.Mode.TopBottom
         Return main
     End Function
 
@@ -67,13 +67,13 @@ Public Class MainWindowTests
     Public Sub ModeComboMergesSideBySideAndTopBottom()
         Dim main As _3D_Merge.Form1 = LoadedWindow()
         Assert.Null(main.i)
-        main.cMode.SelectedIndex = 1
+        main.cMode.SelectedIndex = _3D_Merge.Form1.Mode.TopBottom
         AssertHalves(main, True)
-        main.cMode.SelectedIndex = 0
+        main.cMode.SelectedIndex = _3D_Merge.Form1.Mode.SideBySide
         AssertHalves(main, False)
         ' A newly chosen left picture replaces the one merged before.
         main.txtLeft.Text = Picture("green", Color.Green)
-        main.cMode.SelectedIndex = 1
+        main.cMode.SelectedIndex = _3D_Merge.Form1.Mode.TopBottom
         Assert.Equal(Color.Green.ToArgb(), CType(main.i, Bitmap).GetPixel(20, 5).ToArgb())
     End Sub
 
@@ -82,7 +82,7 @@ Public Class MainWindowTests
         Dim main As _3D_Merge.Form1 = LoadedWindow()
         main.txtRight.Text = Path.Combine(Folder, "notes.txt")
         IO.File.WriteAllText(main.txtRight.Text, "not a picture")
-        Assert.True(Answered(Sub() main.cMode.SelectedIndex = 1))
+        Assert.True(Answered(Sub() main.cMode.SelectedIndex = _3D_Merge.Form1.Mode.TopBottom))
         Assert.Null(main.i)
     End Sub
 
@@ -91,11 +91,11 @@ Public Class MainWindowTests
         Dim main As _3D_Merge.Form1 = LoadedWindow()
         main.txtLeft.Text = Picture("bigleft", Color.Red, 1000, 1000)
         main.txtRight.Text = Picture("bigright", Color.Blue, 1000, 1000)
-        main.cMode.SelectedIndex = 1
+        main.cMode.SelectedIndex = _3D_Merge.Form1.Mode.TopBottom
         Dim before As Long = Diagnostics.Process.GetCurrentProcess().WorkingSet64
         For n As Integer = 1 To 10
-            main.cMode.SelectedIndex = 0
-            main.cMode.SelectedIndex = 1
+            main.cMode.SelectedIndex = _3D_Merge.Form1.Mode.SideBySide
+            main.cMode.SelectedIndex = _3D_Merge.Form1.Mode.TopBottom
         Next
         ' Each merge is 4 MB; keeping all twenty would add 80 MB.
         Assert.InRange(Diagnostics.Process.GetCurrentProcess().WorkingSet64 - before, Long.MinValue, 40000000L)
